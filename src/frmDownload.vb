@@ -1,0 +1,40 @@
+Imports System.IO
+Imports System.Net
+
+Public Class frmDownload
+
+   Public Property URL As String = ""
+
+   Private Sub frmDownload_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+      Try
+         ' Nothing is inserted between the two parts, so UpdatePath must end with a separator.
+         Dim FileName As String = String.Format("{0}{1}", Utilities.UpdatePath, System.IO.Path.GetFileName(URL))
+         Dim webClient As New WebClient
+         AddHandler webClient.DownloadProgressChanged, AddressOf DownloadProgressChanged
+         webClient.DownloadFileAsync(New Uri(URL), FileName)
+         ' Pumping messages lets progress events reach the bar while the download runs; the form
+         ' closes only afterwards.
+         While webClient.IsBusy
+            Utilities.DoEvents()
+         End While
+
+      Catch ex As Exception
+         Utilities.ErrHandler(ex, "")
+
+      Finally
+         Me.Close()
+         MyBase.Dispose()
+
+      End Try
+
+   End Sub
+
+   Private Sub DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs)
+      Me.prgBar1.Value = e.ProgressPercentage
+      Utilities.DoEvents()
+   End Sub
+
+   Private Sub frmDownload_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+
+   End Sub
+End Class
