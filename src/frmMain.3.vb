@@ -335,5 +335,273 @@ Partial Public Class frmMain
 
 #End Region
 
+#Region "Análisis de la carpeta"
+    Private Shared ReadOnly serializadores As New Dictionary(Of String, Xml.Serialization.XmlSerializer)
+
+    ''' <summary>
+    ''' Lee cada *.xml de la carpeta con analizarFactura, mostrando el avance; al terminar muestra los
+    ''' productos repetidos o, sin ellos, crea los catálogos conservando sus números.
+    ''' </summary>
+    Public Sub AnalizarCarpeta(ByVal ruta As String)
+        oReporteXML = New ReporteXML
+        oParametros.RFC = Nothing
+        oParametros.Nombre = Nothing
+        oParametros.RegimenFiscal = Nothing
+        sRFCNoValido = ""
+        fechaCFDI = DateTime.MinValue
+        lCliente.Clear()
+        lConcepto.Clear()
+        lProductosRepetidos.Clear()
+        lImpFedTraslado.Clear()
+        lImpFedRetencion.Clear()
+        lImpLocTraslado.Clear()
+        lImpLocRetencion.Clear()
+        lNomina.Clear()
+
+        Dim archivos As String() = Directory.GetFiles(ruta, "*.xml")
+        oReporteXML.TotalArchivosEncontrados = archivos.Length
+        IsBusy = True
+        IsCancel = False
+        pnlTAdjuntarEstatus.Visible = True
+        prgBar1.Maximum = Math.Max(archivos.Length, 1)
+        prgBar1.Value = 0
+        Try
+            For i As Integer = 0 To archivos.Length - 1
+                Utilities.DoEvents()
+                If IsCancel Then Exit For
+                lblStatus.Text = String.Format("Analizando {0} de {1}: {2}", i + 1, archivos.Length, Path.GetFileName(archivos(i)))
+                analizarFactura(archivos(i))
+                prgBar1.Value = i + 1
+            Next
+        Finally
+            IsBusy = False
+            pnlTAdjuntarEstatus.Visible = False
+        End Try
+
+        If IsCancel Then
+            UiTabAdjuntar.Selected = True
+            Return
+        End If
+
+        For Each grupo In lConcepto.Where(Function(c) Not String.IsNullOrEmpty(c.NoIdentificacion)).GroupBy(Function(c) c.NoIdentificacion).Where(Function(g) g.Count > 1)
+            lProductosRepetidos.Add(New ProductosRepetidos With {.NoIdentificacion = grupo.Key, .Total = grupo.Count})
+        Next
+
+        If lProductosRepetidos.Count > 0 Then
+            txtTProductoProdIguales.Text = String.Join(Environment.NewLine, lProductosRepetidos.Select(Function(p) String.Format("No. de identificación {0}: {1} productos distintos", p.NoIdentificacion, p.Total)))
+            UiTabProducto.Selected = True
+        Else
+            CrearXMLCatalogos(False)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Clasifica un archivo en oReporteXML y, si es un CFDI 3.3 timbrado del emisor de la cuenta, toma
+    ''' de él clientes o empleados, productos e impuestos.
+    ''' </summary>
+    Private Sub analizarFactura(ByVal rutaArchivo As String)
+        Try
+            Dim documento As New XmlDocument
+            Try
+                If New FileInfo(rutaArchivo).Length > Utilities.TAM_MAX_ARCHIVO_XML Then Throw New XmlException()
+                documento.Load(rutaArchivo)
+            Catch ex As XmlException
+                oReporteXML.NoSonXML += 1
+                Return
+            End Try
+
+            Dim ns As New XmlNamespaceManager(documento.NameTable)
+            ns.AddNamespace("cfdi", Utilities.NAMESPACE_CFDI_33)
+            ns.AddNamespace("tfd", Utilities.NAMESPACE_TIMBREFISCALDIGITAL_11)
+            ns.AddNamespace("nomina12", Utilities.NAMESPACE_NOMINA_12)
+            ns.AddNamespace("implocal", Utilities.NAMESPACE_IMPUESTOS_LOCALES)
+
+            Dim comprobante As XmlElement = CType(documento.SelectSingleNode("/cfdi:Comprobante", ns), XmlElement)
+            If comprobante Is Nothing OrElse comprobante.GetAttribute("Version") <> "3.3" Then
+                oReporteXML.NoSonVersion33 += 1
+                Return
+            End If
+            If comprobante.SelectSingleNode("cfdi:Complemento/tfd:TimbreFiscalDigital", ns) Is Nothing Then
+                oReporteXML.NoTimbrados += 1
+                Return
+            End If
+
+            Dim emisor As Emisor = Deserializar(Of Emisor)(comprobante.SelectSingleNode("cfdi:Emisor", ns))
+            If emisor.Rfc Is Nothing OrElse Not System.Text.RegularExpressions.Regex.IsMatch(emisor.Rfc, Utilities.REGEX_RFC) Then
+                oReporteXML.RFCNoValidos += 1
+                sRFCNoValido = emisor.Rfc
+                Return
+            End If
+            If String.IsNullOrEmpty(oParametros.RFC) Then
+                oParametros.RFC = emisor.Rfc
+                oParametros.Nombre = emisor.Nombre
+                oParametros.RegimenFiscal = emisor.RegimenFiscal
+            ElseIf emisor.Rfc <> oParametros.RFC Then
+                oReporteXML.OtroRFC += 1
+                Return
+            End If
+
+            Dim fecha As Date = Date.Parse(comprobante.GetAttribute("Fecha"), Globalization.CultureInfo.InvariantCulture)
+            If fecha > fechaCFDI Then fechaCFDI = fecha
+
+            Dim nominas As XmlNodeList = comprobante.SelectNodes("cfdi:Complemento/nomina12:Nomina", ns)
+            If nominas.Count > 0 Then
+                For Each nodo As XmlNode In nominas
+                    lNomina.Add(Deserializar(Of Nomina1_2)(nodo))
+                Next
+            Else
+                Dim receptor As Receptor = Deserializar(Of Receptor)(comprobante.SelectSingleNode("cfdi:Receptor", ns))
+                receptor.fechaCFDI = fecha
+                Dim cliente As Receptor = lCliente.Find(Function(c) c.Rfc = receptor.Rfc)
+                If cliente Is Nothing Then
+                    lCliente.Add(receptor)
+                ElseIf fecha > cliente.fechaCFDI Then
+                    lCliente(lCliente.IndexOf(cliente)) = receptor
+                End If
+            End If
+
+            For Each nodo As XmlNode In comprobante.SelectNodes("cfdi:Conceptos/cfdi:Concepto", ns)
+                Dim concepto As Concepto = Deserializar(Of Concepto)(nodo)
+                concepto.fechaCFDI = fecha
+                Dim producto As Concepto = lConcepto.Find(Function(c) c.NoIdentificacion = concepto.NoIdentificacion AndAlso c.ClaveProdServ = concepto.ClaveProdServ AndAlso c.ClaveUnidad = concepto.ClaveUnidad AndAlso c.Descripcion = concepto.Descripcion)
+                If producto Is Nothing Then
+                    lConcepto.Add(concepto)
+                ElseIf fecha > producto.fechaCFDI Then
+                    lConcepto(lConcepto.IndexOf(producto)) = concepto
+                End If
+                If concepto.Impuestos IsNot Nothing Then
+                    For Each traslado As TrasladoConcepto In If(concepto.Impuestos.Traslados, New List(Of TrasladoConcepto))
+                        If Not lImpFedTraslado.Exists(Function(t) t.Impuesto = traslado.Impuesto AndAlso t.TipoFactor = traslado.TipoFactor AndAlso t.TasaOCuota = traslado.TasaOCuota) Then lImpFedTraslado.Add(traslado)
+                    Next
+                    For Each retencion As RetencionConcepto In If(concepto.Impuestos.Retenciones, New List(Of RetencionConcepto))
+                        If Not lImpFedRetencion.Exists(Function(r) r.Impuesto = retencion.Impuesto AndAlso r.TipoFactor = retencion.TipoFactor AndAlso r.TasaOCuota = retencion.TasaOCuota) Then lImpFedRetencion.Add(retencion)
+                    Next
+                End If
+            Next
+
+            Dim nodoLocales As XmlNode = comprobante.SelectSingleNode("cfdi:Complemento/implocal:ImpuestosLocales", ns)
+            If nodoLocales IsNot Nothing Then
+                Dim locales As ImpuestosLocales = Deserializar(Of ImpuestosLocales)(nodoLocales)
+                For Each traslado As TrasladoLocal In If(locales.TrasladosLocales, New List(Of TrasladoLocal))
+                    If Not lImpLocTraslado.Exists(Function(t) t.ImpLocTrasladado = traslado.ImpLocTrasladado AndAlso t.TasadeTraslado = traslado.TasadeTraslado) Then lImpLocTraslado.Add(traslado)
+                Next
+                For Each retencion As RetencionLocal In If(locales.RetencionesLocales, New List(Of RetencionLocal))
+                    If Not lImpLocRetencion.Exists(Function(r) r.ImpLocRetenido = retencion.ImpLocRetenido AndAlso r.TasadeRetencion = retencion.TasadeRetencion) Then lImpLocRetencion.Add(retencion)
+                Next
+            End If
+
+            oReporteXML.Exitosos += 1
+        Catch ex As Exception
+            Utilities.RegistrarLogErrorXML(ex, rutaArchivo)
+            oReporteXML.lRutaComprobanteError.Add(rutaArchivo)
+        End Try
+    End Sub
+
+    ''' <summary>Lee un nodo del comprobante como T; sus elementos sin espacio de nombres toman el del nodo.</summary>
+    Private Shared Function Deserializar(Of T)(ByVal nodo As XmlNode) As T
+        Dim llave As String = GetType(T).FullName & "|" & nodo.NamespaceURI & "|" & nodo.LocalName
+        Dim serializador As Xml.Serialization.XmlSerializer = Nothing
+        If Not serializadores.TryGetValue(llave, serializador) Then
+            Dim raiz As New Xml.Serialization.XmlRootAttribute(nodo.LocalName) With {.Namespace = nodo.NamespaceURI}
+            serializador = New Xml.Serialization.XmlSerializer(GetType(T), New Xml.Serialization.XmlAttributeOverrides(), Type.EmptyTypes, raiz, nodo.NamespaceURI)
+            serializadores(llave) = serializador
+        End If
+        Using lector As New XmlNodeReader(nodo)
+            Return CType(serializador.Deserialize(lector), T)
+        End Using
+    End Function
+#End Region
+
+#Region "Catálogos"
+    Private Sub CrearCatalogoEmpleados(ByVal nominas As List(Of Nomina1_2), ByVal lArchivos As List(Of WS_CuentaExpress.EntradaZip))
+        Dim filas As New List(Of String)
+        filas.Add(FilaCSV("NumEmpleado", "Curp", "NumSeguridadSocial", "FechaInicioRelLaboral", "TipoContrato", "TipoJornada", "TipoRegimen", "Departamento", "Puesto", "RiesgoPuesto", "PeriodicidadPago", "Banco", "CuentaBancaria", "SalarioDiarioIntegrado", "ClaveEntFed"))
+        For Each e As ReceptorNomina1_2 In nominas.Where(Function(n) n.ReceptorNomina1_2 IsNot Nothing).Select(Function(n) n.ReceptorNomina1_2).GroupBy(Function(r) r.CURP).Select(Function(g) g.First()).Take(C_LIMITE_EMPLEADOS)
+            filas.Add(FilaCSV(e.NumEmpleado, e.CURP, e.NumSeguridadSocial, e.FechaInicioRelLaboralTexto, e.TipoContrato, e.TipoJornada, e.TipoRegimen, e.Departamento, e.Puesto, e.RiesgoPuesto, e.PeriodicidadPago, e.Banco, e.CuentaBancaria, e.SalarioDiarioIntegrado.ToString(Globalization.CultureInfo.InvariantCulture), e.ClaveEntFed))
+        Next
+        AgregarCatalogo("Empleados.csv", filas, lArchivos)
+    End Sub
+
+    Private Sub CrearCatalogoClientes(ByVal clientes As List(Of Receptor), ByVal lArchivos As List(Of WS_CuentaExpress.EntradaZip))
+        Dim filas As New List(Of String)
+        filas.Add(FilaCSV("Rfc", "Nombre", "ResidenciaFiscal", "NumRegIdTrib", "UsoCFDI"))
+        For Each c As Receptor In clientes.OrderByDescending(Function(r) r.fechaCFDI).Take(C_LIMITE_CLIENTES)
+            filas.Add(FilaCSV(c.Rfc, c.Nombre, c.ResidenciaFiscal, c.NumRegIdTrib, c.UsoCFDI))
+        Next
+        AgregarCatalogo("Clientes.csv", filas, lArchivos)
+    End Sub
+
+    ''' <summary>Con bCrearNoIdentificacion cada producto recibe un número nuevo: 1, 2, 3...</summary>
+    Private Sub CrearCatalogoProductos(ByVal bCrearNoIdentificacion As Boolean, ByVal lArchivos As List(Of WS_CuentaExpress.EntradaZip))
+        Dim filas As New List(Of String)
+        filas.Add(FilaCSV("NoIdentificacion", "ClaveProdServ", "ClaveUnidad", "Unidad", "Descripcion", "ValorUnitario"))
+        Dim numero As Integer = 0
+        For Each p As Concepto In lConcepto.OrderByDescending(Function(c) c.fechaCFDI).Take(C_LIMITE_PRODUCTOS)
+            numero += 1
+            filas.Add(FilaCSV(If(bCrearNoIdentificacion, numero.ToString(), p.NoIdentificacion), p.ClaveProdServ, p.ClaveUnidad, p.Unidad, p.Descripcion, p.ValorUnitario.ToString(Globalization.CultureInfo.InvariantCulture)))
+        Next
+        AgregarCatalogo("Productos.csv", filas, lArchivos)
+    End Sub
+
+    Private Sub CrearCatalogoImpuestos(ByVal lArchivos As List(Of WS_CuentaExpress.EntradaZip))
+        Dim c As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        Dim filas As New List(Of String)
+        filas.Add(FilaCSV("Tipo", "Impuesto", "TipoFactor", "TasaOCuota"))
+        For Each t As TrasladoConcepto In lImpFedTraslado
+            filas.Add(FilaCSV("Traslado federal", t.Impuesto, t.TipoFactor, t.TasaOCuota.ToString(c)))
+        Next
+        For Each r As RetencionConcepto In lImpFedRetencion
+            filas.Add(FilaCSV("Retención federal", r.Impuesto, r.TipoFactor, r.TasaOCuota.ToString(c)))
+        Next
+        For Each t As TrasladoLocal In lImpLocTraslado
+            filas.Add(FilaCSV("Traslado local", t.ImpLocTrasladado, "Tasa", t.TasadeTraslado.ToString(c)))
+        Next
+        For Each r As RetencionLocal In lImpLocRetencion
+            filas.Add(FilaCSV("Retención local", r.ImpLocRetenido, "Tasa", r.TasadeRetencion.ToString(c)))
+        Next
+        AgregarCatalogo("Impuestos.csv", filas, lArchivos)
+    End Sub
+
+    Private Shared Function FilaCSV(ByVal ParamArray campos As String()) As String
+        Return String.Join(",", campos.Select(Function(campo) Utilities.GenerarCampoCSV(campo)))
+    End Function
+
+    Private Shared Sub AgregarCatalogo(ByVal nombre As String, ByVal filas As List(Of String), ByVal lArchivos As List(Of WS_CuentaExpress.EntradaZip))
+        lArchivos.Add(New WS_CuentaExpress.EntradaZip With {.Nombre = nombre, .Archivo = System.Text.Encoding.UTF8.GetBytes(String.Join(vbCrLf, filas))})
+    End Sub
+
+    ''' <summary>Guarda los catálogos en un zip bajo Utilities.CatalogosPath; un fallo queda en mensajeError.</summary>
+    Private Function crearZipCatalogos(ByVal lArchivos As List(Of WS_CuentaExpress.EntradaZip), ByRef mensajeError As String) As Boolean
+        Try
+            Dim rutaZip As String = String.Format("{0}Catalogos_{1}_{2:yyyyMMddHHmmss}.zip", Utilities.CatalogosPath, oParametros.RFC, DateTime.Now)
+            Using zip As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(File.Create(rutaZip))
+                For Each entrada As WS_CuentaExpress.EntradaZip In lArchivos
+                    zip.PutNextEntry(New ICSharpCode.SharpZipLib.Zip.ZipEntry(entrada.Nombre) With {.DateTime = DateTime.Now, .Size = entrada.Archivo.Length})
+                    zip.Write(entrada.Archivo, 0, entrada.Archivo.Length)
+                Next
+            End Using
+            Return True
+        Catch ex As Exception
+            mensajeError = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>Pone las cifras de oReporteXML en el resumen; con mostrar en True pasa a ese paso.</summary>
+    Private Sub MostrarReporte(ByVal mostrar As Boolean)
+        lblTResumenTotalRes.Text = oReporteXML.TotalArchivosEncontrados.ToString()
+        lblTResumenAnalizadosRes.Text = oReporteXML.Exitosos.ToString()
+        lblTResumenNoCompatiblesRes.Text = oReporteXML.NoSonXML.ToString()
+        lblTResumenVersionRes.Text = oReporteXML.NoSonVersion33.ToString()
+        lblTResumenTimbreRes.Text = oReporteXML.NoTimbrados.ToString()
+        lblTResumenRFCRes.Text = (oReporteXML.OtroRFC + oReporteXML.RFCNoValidos).ToString()
+        lblTResumenNoAnalizadosRes.Text = oReporteXML.lRutaComprobanteError.Count.ToString()
+        lblRFCEncontrado.Text = oParametros.RFC
+        If mostrar Then
+            UiTabResumen.Selected = True
+            NumPaso(3)
+        End If
+    End Sub
+#End Region
 
 End Class

@@ -82,4 +82,152 @@ Partial Public Class frmMain
     ''' </summary>
     Private fechaCFDI As DateTime
 
+    ''' <summary>Muestra el logotipo de la marca configurada y, en la versión de pruebas, el RFC a crear.</summary>
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Utilities.CreatePaths()
+        Utilities.Marca = System.Configuration.ConfigurationManager.AppSettings("Marca")
+        For Each pic As PictureBox In {PicFL, PicFI, PicFD, picFY}
+            pic.Visible = Not String.IsNullOrEmpty(Utilities.Marca) AndAlso pic.Name.EndsWith(Utilities.Marca, StringComparison.OrdinalIgnoreCase)
+        Next
+        pnlTCorreoPruebas.Visible = CBool(System.Configuration.ConfigurationManager.AppSettings("VersionPrueba"))
+    End Sub
+
+    Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        UiTabBienvenido.Selected = True
+        NumPaso(1)
+    End Sub
+
+    Private Sub btnTBienvenido01_Click(sender As Object, e As EventArgs) Handles btnTBienvenido01.Click
+        UiTabCorreo.Selected = True
+    End Sub
+
+    Private Sub btnTCorreo01_Click(sender As Object, e As EventArgs) Handles btnTCorreo01.Click
+        Dim correo As String = txtEmail.Text.Trim
+        Dim rfc As String = txtRFC.Text.Trim
+        Dim correoRequerido As Boolean = String.IsNullOrEmpty(correo)
+        Dim correoInvalido As Boolean = Not correoRequerido AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(correo, Utilities.REGEX_EMAIL)
+        Dim rfcInvalido As Boolean = CBool(System.Configuration.ConfigurationManager.AppSettings("VersionPrueba")) AndAlso rfc <> "" AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(rfc, Utilities.REGEX_RFC)
+        lblCorreoRequerido.Visible = correoRequerido
+        lblCorreoInvalido.Visible = correoInvalido
+        lblRFCInvalido.Visible = rfcInvalido
+        If correoRequerido OrElse correoInvalido OrElse rfcInvalido Then Return
+
+        oParametros.email = correo
+        UiTabAdjuntar.Selected = True
+        NumPaso(2)
+    End Sub
+
+    Private Sub btnTAdjuntar01_Click(sender As Object, e As EventArgs) Handles btnTAdjuntar01.Click
+        If IsBusy Then Return
+        Using dialogo As New FolderBrowserDialog
+            If dialogo.ShowDialog(Me) <> DialogResult.OK Then Return
+            txtTAdjuntarRuta.Text = dialogo.SelectedPath
+        End Using
+        AnalizarCarpeta(txtTAdjuntarRuta.Text)
+    End Sub
+
+    Private Sub btnCancelarAnalisis_Click(sender As Object, e As EventArgs) Handles btnCancelarAnalisis.Click
+        IsCancel = True
+    End Sub
+
+    Private Sub btnTProductoContinuar_Click(sender As Object, e As EventArgs) Handles btnTProductoContinuar.Click
+        UiTabConservar.Selected = True
+    End Sub
+
+    Private Sub btnTProductoCancelar_Click(sender As Object, e As EventArgs) Handles btnTProductoCancelar.Click, btnTResumenCancelar.Click
+        UiTabAdjuntar.Selected = True
+        NumPaso(2)
+    End Sub
+
+    Private Sub btnTConservar_Click(sender As Object, e As EventArgs) Handles btnTConservar.Click
+        CrearXMLCatalogos(False)
+    End Sub
+
+    Private Sub btnTConservarReasignar_Click(sender As Object, e As EventArgs) Handles btnTConservarReasignar.Click
+        CrearXMLCatalogos(True)
+    End Sub
+
+    Private Sub btnTResumenContinuar_Click(sender As Object, e As EventArgs) Handles btnTResumenContinuar.Click
+        UiTabEspera.Selected = True
+        Utilities.CursorWait(Me)
+        CrearCuentaWS()
+        If oReporteXML.lRutaComprobanteError.Count > 0 Then EnviarCorreoXMLErrorWS()
+    End Sub
+
+    Private Sub btnTExitoContinuar_Click(sender As Object, e As EventArgs) Handles btnTExitoContinuar.Click
+        UiTabCorrecto.Selected = True
+    End Sub
+
+    Private Sub lnkTCorrectoCopiarUs_Click(sender As Object, e As EventArgs) Handles lnkTCorrectoCopiarUs.Click
+        Clipboard.SetText(lblTCorrectoUs.Text)
+    End Sub
+
+    Private Sub lnkTCorrectoCopiarCuenta_Click(sender As Object, e As EventArgs) Handles lnkTCorrectoCopiarCuenta.Click
+        Clipboard.SetText(lblTCorrectoCuenta.Text)
+    End Sub
+
+    Private Sub lnkTCorrectoPass_Click(sender As Object, e As EventArgs) Handles lnkTCorrectoPass.Click
+        Clipboard.SetText(lblTCorrectoPass.Text)
+    End Sub
+
+    ''' <summary>Descarga el instalador de la marca y abre su portal; ambos se eligen por el sufijo de Marca.</summary>
+    Private Sub btnTCorrectoLink_Click(sender As Object, e As EventArgs) Handles btnTCorrectoLink.Click
+        Dim urlInstalador As String = urlCuentaExpressFL
+        Dim urlPortal As String = urlOnLineFL
+        Select Case Utilities.Marca
+            Case "FI"
+                urlInstalador = urlCuentaExpressFI
+                urlPortal = urlOnLineFI
+            Case "FD"
+                urlInstalador = urlCuentaExpressFD
+                urlPortal = urlOnLineFD
+            Case "FY"
+                urlInstalador = urlCuentaExpressFY
+                urlPortal = urlOnLineFY
+        End Select
+
+        IO.Directory.CreateDirectory(Utilities.UpdatePath)
+        Using descarga As New frmDownload With {.URL = urlInstalador}
+            descarga.ShowDialog(Me)
+        End Using
+        Process.Start(urlPortal)
+    End Sub
+
+    ''' <summary>Envía a soporte los registros y catálogos de hoy.</summary>
+    Private Sub btnTErrorReportarProblema_Click(sender As Object, e As EventArgs) Handles btnTErrorReportarProblema.Click
+        Dim funcion As String = "btnTErrorReportarProblema_Click"
+        Try
+            oParametros.token = Utilities.EncryptSha256(token)
+            oParametros.email = txtEmail.Text.Trim
+            oParametros.lArchivos = ObtenerArchivosParaSoporte()
+            Dim servicio As New WS_CuentaExpress.ServicioCuentaExpressClient
+            oWSRespuesta = servicio.EnviarCorreoSoporte(oParametros, "CuentaExpress. Reporte de problema.")
+            If oWSRespuesta.BanderaExito Then
+                UiTabFinalizar.Selected = True
+            Else
+                MostrarError(Nothing, True, funcion, oParametros.email, "servicio.EnviarCorreoSoporte(oParametros)", oWSRespuesta.MensajeError)
+            End If
+        Catch ex As Exception
+            MostrarError(ex, True, funcion, oParametros.email, "servicio.EnviarCorreoSoporte(oParametros)", "No se envió el reporte")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Registra la excepción, o la acción con su mensaje cuando no la hay; con mostrar en True pasa al
+    ''' paso de error.
+    ''' </summary>
+    Private Sub MostrarError(ex As Exception, mostrar As Boolean, funcion As String, usuario As String, accion As String, mensaje As String)
+        If ex IsNot Nothing Then
+            Utilities.RegistrarLogError(ex, Me.Name, funcion, usuario, oParametros.RFC)
+        Else
+            Utilities.RegistrarLog(funcion, usuario, accion, mensaje, "")
+        End If
+        If mostrar Then UiTabError.Selected = True
+    End Sub
+
+    ''' <summary>Muestra en picNumeroPaso la imagen del paso n (recursos Paso1 a Paso4).</summary>
+    Private Sub NumPaso(n As Integer)
+        picNumeroPaso.Image = CType(My.Resources.ResourceManager.GetObject("Paso" & n), Image)
+    End Sub
+
 End Class
