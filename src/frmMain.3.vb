@@ -359,6 +359,7 @@ Partial Public Class frmMain
         lNomina.Clear()
 
         Dim archivos As String() = Directory.GetFiles(ruta, "*.xml")
+        Array.Sort(archivos, StringComparer.Ordinal)
         oReporteXML.TotalArchivosEncontrados = archivos.Length
         IsBusy = True
         IsCancel = False

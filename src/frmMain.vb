@@ -187,10 +187,18 @@ Partial Public Class frmMain
         End Select
 
         IO.Directory.CreateDirectory(Utilities.UpdatePath)
-        Using descarga As New frmDownload With {.URL = urlInstalador}
-            descarga.ShowDialog(Me)
-        End Using
-        Process.Start(urlPortal)
+        ' frmDownload closes and disposes itself once the download ends.
+        Dim descarga As New frmDownload With {.URL = urlInstalador}
+        descarga.Show(Me)
+        While Not descarga.IsDisposed
+            Utilities.DoEvents()
+        End While
+        Try
+            Process.Start(urlPortal)
+        Catch ex As Win32Exception
+            ' Mono has no shell that opens an address; xdg-open opens it in the browser.
+            Process.Start("xdg-open", urlPortal)
+        End Try
     End Sub
 
     ''' <summary>Envía a soporte los registros y catálogos de hoy.</summary>
