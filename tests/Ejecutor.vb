@@ -5,12 +5,14 @@ Imports System.Reflection
 ''' line "N passed, N failed".
 ''' </summary>
 Public Class Ejecutor
+    ' PruebasInicio runs first: it changes appSettings, which can be done only until System.Web (the
+    ' program's HttpUtility) takes over the configuration system.
     <STAThread>
     Public Shared Function Main(args As String()) As Integer
         Dim pasaron As Integer = 0, fallaron As Integer = 0
-        For Each clase In GetType(Ejecutor).Assembly.GetTypes().Where(Function(t) t.Name.StartsWith("Pruebas")).OrderBy(Function(t) t.Name)
+        For Each clase In GetType(Ejecutor).Assembly.GetTypes().Where(Function(t) t.Name.StartsWith("Pruebas")).OrderBy(Function(t) t.Name <> "PruebasInicio").ThenBy(Function(t) t.Name)
             For Each metodo In clase.GetMethods(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).OrderBy(Function(m) m.MetadataToken)
-                If args.Length > 0 AndAlso Not metodo.Name.Contains(args(0)) Then Continue For
+                If args.Length > 0 AndAlso Not (clase.Name & "." & metodo.Name).Contains(args(0)) Then Continue For
                 Try
                     metodo.Invoke(Activator.CreateInstance(clase), Nothing)
                     pasaron += 1
@@ -81,7 +83,7 @@ Public Module Ayuda
     ''' <summary>Changes an appSettings value of the running program (in Mono's loaded configuration).</summary>
     Public Sub Ajuste(clave As String, valor As String)
         Dim sistema = GetType(Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim configuracion = CType(sistema.GetType().GetField("cfg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(sistema), Configuration.Configuration)
+        Dim configuracion = CType(sistema.GetType().GetProperty("Configuration", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(sistema, Nothing), Configuration.Configuration)
         configuracion.AppSettings.Settings(clave).Value = valor
     End Sub
 
