@@ -404,7 +404,10 @@ Partial Public Class frmMain
         Try
             Dim documento As New XmlDocument
             Try
-                If New FileInfo(rutaArchivo).Length > Utilities.TAM_MAX_ARCHIVO_XML Then Throw New XmlException()
+                If New FileInfo(rutaArchivo).Length > Utilities.TAM_MAX_ARCHIVO_XML Then
+                    oReporteXML.NoSonXML += 1
+                    Return
+                End If
                 documento.Load(rutaArchivo)
             Catch ex As XmlException
                 oReporteXML.NoSonXML += 1
