@@ -150,8 +150,24 @@ Partial Public Class frmMain
     Private Sub btnTResumenContinuar_Click(sender As Object, e As EventArgs) Handles btnTResumenContinuar.Click
         UiTabEspera.Selected = True
         Utilities.CursorWait(Me)
-        CrearCuentaWS()
-        If oReporteXML.lRutaComprobanteError.Count > 0 Then EnviarCorreoXMLErrorWS()
+        SinContexto(Sub()
+                        CrearCuentaWS()
+                        If oReporteXML.lRutaComprobanteError.Count > 0 Then EnviarCorreoXMLErrorWS()
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Calls the service without the window's synchronization context: Mono's HTTP client can resume
+    ''' a call on it, and it waits for this very thread, which waits for the call.
+    ''' </summary>
+    Private Shared Sub SinContexto(llamada As Action)
+        Dim contexto = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        Try
+            llamada()
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(contexto)
+        End Try
     End Sub
 
     Private Sub btnTExitoContinuar_Click(sender As Object, e As EventArgs) Handles btnTExitoContinuar.Click
@@ -209,7 +225,7 @@ Partial Public Class frmMain
             oParametros.email = txtEmail.Text.Trim
             oParametros.lArchivos = ObtenerArchivosParaSoporte()
             Dim servicio As New WS_CuentaExpress.ServicioCuentaExpressClient
-            oWSRespuesta = servicio.EnviarCorreoSoporte(oParametros, "CuentaExpress. Reporte de problema.")
+            SinContexto(Sub() oWSRespuesta = servicio.EnviarCorreoSoporte(oParametros, "CuentaExpress. Reporte de problema."))
             If oWSRespuesta.BanderaExito Then
                 UiTabFinalizar.Selected = True
             Else
