@@ -21,7 +21,7 @@ Friend Module Module1
             Return CStr(obj).Trim
          End If
       Catch ex As Exception
-         Return Module1.ESTR
+         Return returnValue
       End Try
 
    End Function

@@ -252,9 +252,9 @@ Public Class Percepcion1_2
 
     Private _Concepto As String
 
-    Private _ImporteGravado As Decimal = -1
+    Private _ImporteGravado As Decimal = 0
 
-    Private _ImporteExento As Decimal = -1
+    Private _ImporteExento As Decimal = 0
 
 
     Private _AccionesOTitulos As AccionesOTitulos
@@ -488,17 +488,16 @@ Public Class HorasExtra1_2
     <DataMemberAttribute(), XmlAttribute("ImportePagado")> _
     Public Property ImportePagadoTexto() As String
         Get
-            ' String.Format and Decimal.TryParse both use the current culture. The decimal
-            ' separator written and accepted therefore depends on the machine's regional
-            ' settings.
+            ' String.Format and Decimal.TryParse both use the invariant culture, so the decimal
+            ' separator is always a point, whatever the machine's regional settings.
             If Me.ImportePagado = -1 Then Return Nothing
-            Return String.Format("{0}", Me.ImportePagado)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.ImportePagado)
         End Get
         Set(ByVal Value As String)
             Dim d As Decimal = 0
 
             ImportePagado = 0
-            If Decimal.TryParse(Value, d) Then ImportePagado = d
+            If Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d) Then ImportePagado = d
 
         End Set
     End Property
@@ -536,12 +535,12 @@ Public Class JubilacionPensionRetiro
     Public Property IngresoAcumulableTexto() As String
         Get
             If Me.IngresoAcumulable = -1 Then Return Nothing
-            Return String.Format("{0}", Me.IngresoAcumulable)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoAcumulable)
         End Get
         Set(ByVal Value As String)
             Dim d As Decimal = 0
             IngresoAcumulable = 0
-            If Decimal.TryParse(Value, d) Then IngresoAcumulable = d
+            If Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d) Then IngresoAcumulable = d
 
         End Set
     End Property
@@ -573,12 +572,12 @@ Public Class JubilacionPensionRetiro
     Public Property IngresoNoAcumulableTexto() As String
         Get
             If Me.IngresoNoAcumulable = -1 Then Return Nothing
-            Return String.Format("{0}", Me.IngresoNoAcumulable)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoNoAcumulable)
         End Get
         Set(ByVal Value As String)
             Dim d As Decimal = 0
             IngresoNoAcumulable = 0
-            If Decimal.TryParse(Value, d) Then IngresoNoAcumulable = d
+            If Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d) Then IngresoNoAcumulable = d
 
         End Set
     End Property
@@ -676,12 +675,12 @@ Public Class SeparacionIndemnizacion
     Public Property UltimSueldoMensOrdTexto() As String
         Get
             If Me.UltimoSueldoMensOrd = -1 Then Return Nothing
-            Return String.Format("{0}", Me.UltimoSueldoMensOrd)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.UltimoSueldoMensOrd)
         End Get
         Set(ByVal Value As String)
             Dim d As Decimal = 0
             UltimoSueldoMensOrd = 0
-            If Decimal.TryParse(Value, d) Then UltimoSueldoMensOrd = d
+            If Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d) Then UltimoSueldoMensOrd = d
 
         End Set
     End Property
@@ -718,12 +717,12 @@ Public Class SeparacionIndemnizacion
     Public Property IngresoAcumulableTexto() As String
         Get
             If Me.IngresoAcumulable = -1 Then Return Nothing
-            Return String.Format("{0}", Me.IngresoAcumulable)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoAcumulable)
         End Get
         Set(ByVal Value As String)
             Dim d As Decimal = 0
             IngresoAcumulable = 0
-            If Decimal.TryParse(Value, d) Then IngresoAcumulable = d
+            If Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d) Then IngresoAcumulable = d
 
         End Set
     End Property
@@ -746,12 +745,12 @@ Public Class SeparacionIndemnizacion
     Public Property IngresoNoAcumulableTexto() As String
         Get
             If Me.IngresoNoAcumulable = -1 Then Return Nothing
-            Return String.Format("{0}", Me.IngresoNoAcumulable)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoNoAcumulable)
         End Get
         Set(ByVal Value As String)
             Dim d As Decimal = 0
             IngresoNoAcumulable = 0
-            If Decimal.TryParse(Value, d) Then IngresoNoAcumulable = d
+            If Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d) Then IngresoNoAcumulable = d
 
         End Set
     End Property

@@ -66,12 +66,12 @@ Public Class Nomina1_2
     <DataMember()> <XmlAttribute("NumDiasPagados")> Public Property NumDiasPagadosTexto As String ' (decimal mayor que 0 (cero) y con 3 decimales. Ej: 90.375).
         Get
             If NumDiasPagados = -1D Then Return Nothing
-            Return String.Format("{0}", NumDiasPagados)
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", NumDiasPagados)
         End Get
         Set(value As String)
             Dim numvalue As Decimal = 0.0
             NumDiasPagados = 0.0
-            If Decimal.TryParse(value, numvalue) Then
+            If Decimal.TryParse(value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, numvalue) Then
                 NumDiasPagados = numvalue
             End If
         End Set

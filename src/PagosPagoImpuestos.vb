@@ -56,8 +56,8 @@
     Public Property TotalImpuestosRetenidosSpecified As Boolean = False
 
     <Xml.Serialization.XmlAttribute()>
-    Public Property TotalImpuestosTrasladados As String
-        Set(value As String)
+    Public Property TotalImpuestosTrasladados As Decimal
+        Set(value As Decimal)
             If value = -1 Then
                 TotalImpuestosTrasladadosSpecified = False
             Else

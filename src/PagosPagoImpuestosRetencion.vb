@@ -5,7 +5,7 @@ Imports System.Xml.Serialization
 <Serializable()> Public Class PagosPagoImpuestosRetencion
 
     Private _Impuesto As String
-    Private _Importe As String
+    Private _Importe As Decimal
 
     <XmlIgnoreAttribute> _
     Public Property ID As String

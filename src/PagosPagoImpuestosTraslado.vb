@@ -47,8 +47,8 @@ Imports System.Xml.Serialization
 
 
     <XmlAttribute()>
-    Public Property Importe As String
-        Set(value As String)
+    Public Property Importe As Decimal
+        Set(value As Decimal)
             If value = -1 Then
                 ImporteSpecified = False
             Else

@@ -57,14 +57,14 @@ Public Class Utilities
     Public Const TAM_MAX_ARCHIVO_XML As Integer = 10350370  '9.87 MB = 10350370 bytes
 
 #Region "Constantes REGEX"
-    Public Const REGEX_ANTIGUEDAD As String = "^P(([1-9][0-9]{0,3})|0)W|P([1-9][0-9]?Y)?(([1-9]|1[012])M)?(0|[1-9]|[12][0-9]|3[01])D$"
+    Public Const REGEX_ANTIGUEDAD As String = "^(P(([1-9][0-9]{0,3})|0)W|P([1-9][0-9]?Y)?(([1-9]|1[012])M)?(0|[1-9]|[12][0-9]|3[01])D)$"
     Public Const REGEX_DATE_FULL As String = "^[0-9]{4}-(0[1-9]|1[0-2])-(0[1-9]|[12][0-9]|3[01])T(([01][0-9]|2[0-3]):[0-5][0-9]:[0-5][0-9])$"
     Public Const REGEX_DATE_SHORT As String = "^[0-9]{4}-(0[1-9]|1[0-2])-(0[1-9]|[12][0-9]|3[01])$"
     Public Const REGEX_CONFIRMACION As String = "^[0-9a-zA-Z]{5}$"
     Public Const REGEX_CURP As String = "^[A-Z][AEIOUX][A-Z]{2}[0-9]{2}(0[1-9]|1[012])(0[1-9]|[12][0-9]|3[01])[MH]([ABCMTZ]S|[BCJMOT]C|[CNPST]L|[GNQ]T|[GQS]R|C[MH]|[MY]N|[DH]G|NE|VZ|DF|SP)[BCDFGHJ-NP-TV-Z]{3}[0-9A-Z][0-9]$"
-    Public Const REGEX_RFC As String = "^([A-Z,Ñ,&]{3,4}([0-9]{2})(0[1-9]|1[0-2])(0[1-9]|1[0-9]|2[0-9]|3[0-1])[A-Z,Ñ|\d]{3})$"
+    Public Const REGEX_RFC As String = "^([A-ZÑ&]{3,4}([0-9]{2})(0[1-9]|1[0-2])(0[1-9]|1[0-9]|2[0-9]|3[0-1])[A-ZÑ\d]{3})$"
     Public Const REGEX_UUID As String = "^[a-f0-9A-F]{8}-[a-f0-9A-F]{4}-[a-f0-9A-F]{4}-[a-f0-9A-F]{4}-[a-f0-9A-F]{12}$"
-    Public Const REGEX_ID_DOCUMENTO As String = "^([a-f0-9A-F]{8}-[a-f0-9A-F]{4}-[a-f0-9A-F]{4}-[a-f0-9A-F]{4}-[a-f0-9A-F]{12})|([0-9]{3}-[0-9]{2}-[0-9]{9})$"
+    Public Const REGEX_ID_DOCUMENTO As String = "^(([a-f0-9A-F]{8}-[a-f0-9A-F]{4}-[a-f0-9A-F]{4}-[a-f0-9A-F]{4}-[a-f0-9A-F]{12})|([0-9]{3}-[0-9]{2}-[0-9]{9}))$"
     Public Const REGEX_CP As String = "^\d{5}$"
     Public Const REGEX_EMAIL As String = "^[\w-]+(?:\.[\w-]+)*@(?:[\w-]+\.)+[a-zA-Z]{2,7}$"
     Public Const REGEX_SERIE As String = "^[^|]{1,25}$"
@@ -87,8 +87,8 @@ Public Class Utilities
     Public Const REGEX_NOMBRE As String = "^[^|]{1,254}$"
     Public Const REGEX_NO_IDENTIFICACION As String = "^[^|]{1,100}$"
     Public Const REGEX_DESCRIPCION As String = "^[^|]{1,1000}$"
-    Public Const REGEX_IMPORTE As String = "^[0-9]{1,18}(.[0-9]{1,6})?$"
-    Public Const REGEX_IMPORTE_MXN As String = "^[0-9]{1,18}(.[0-9]{1,2})?$"
+    Public Const REGEX_IMPORTE As String = "^[0-9]{1,18}(\.[0-9]{1,6})?$"
+    Public Const REGEX_IMPORTE_MXN As String = "^[0-9]{1,18}(\.[0-9]{1,2})?$"
 #End Region
 
     Public Const CBB_URL As String = "https://verificacfdi.facturaelectronica.sat.gob.mx/default.aspx"
@@ -194,7 +194,7 @@ Public Class Utilities
     Public Const XSD_NOMINA_11 As String = "nomina11.xsd"
 
     Public Const NAMESPACE_NOMINA_12 As String = "http://www.sat.gob.mx/nomina12"
-    Public Const SCHEMALOCATION_NOMINA_12 As String = "http://www.sat.gob.mx/nomina http://www.sat.gob.mx/sitio_internet/cfd/nomina/nomina12.xsd"
+    Public Const SCHEMALOCATION_NOMINA_12 As String = "http://www.sat.gob.mx/nomina12 http://www.sat.gob.mx/sitio_internet/cfd/nomina/nomina12.xsd"
     Public Const XSD_NOMINA_12 As String = "nomina12.xsd"
     Public Const XSD_CAT_NOMINA_12 As String = "catNomina.xsd"
 

@@ -72,22 +72,16 @@ Public Class ConceptoVales
     <System.Runtime.Serialization.DataMember()> _
     Public Property identificador As String
 
-    ''' <summary>
-    ''' The date is kept as text and converted back on every read, so it round-trips through the
-    ''' current culture's short date and time format and loses fractions of a second.
-    ''' </summary>
     <System.Xml.Serialization.XmlAttribute()> _
     Public Property fecha As Date
         Get
-            Return CDate(_fecha)
+            Return _fecha
         End Get
         Set(ByVal value As Date)
-            ' Formatting follows the culture active when the value is set, and parsing follows the
-            ' culture active when it is read.
-            _fecha = CStr(value)
+            _fecha = value
         End Set
     End Property
-    Dim _fecha As String
+    Dim _fecha As Date
 
     <System.Xml.Serialization.XmlAttribute("rfc")> _
     <System.Runtime.Serialization.DataMember()> _

@@ -185,14 +185,14 @@ End Class
             Return Me.valorUnitarioField
         End Get
         Set(ByVal value As Decimal)
-            ' -1 means "not given": it clears the private flag and keeps the stored value. Other
+            ' -1 means "not given": it clears the flag and keeps the stored value. Other
             ' negatives are ignored, so the previous value stays. Zero and positive values are
             ' stored.
             If (value = -1) Then
-                Me.valorUnitarioFieldSpecified = False
+                Me.valorUnitarioSpecified = False
             ElseIf (value >= 0) Then
                 Me.valorUnitarioField = value
-                Me.valorUnitarioFieldSpecified = True
+                Me.valorUnitarioSpecified = True
             End If
         End Set
     End Property
@@ -220,10 +220,10 @@ End Class
             ' Same rule as valorUnitario: -1 clears the flag, other negatives are ignored, and 0
             ' or more is stored.
             If (value = -1) Then
-                Me.importeFieldSpecified = False
+                Me.importeSpecified = False
             ElseIf (value >= 0) Then
                 Me.importeField = value
-                Me.importeFieldSpecified = True
+                Me.importeSpecified = True
             End If
         End Set
     End Property

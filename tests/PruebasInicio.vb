@@ -103,6 +103,36 @@ Public Class PruebasInicio
         End Try
     End Sub
 
+    Public Sub Descarga_fallida_avisa_y_no_deja_archivo()
+        ' A port of this machine where nothing listens refuses the download.
+        Dim libre As New TcpListener(IPAddress.Loopback, 0)
+        libre.Start()
+        Dim puerto = CType(libre.LocalEndpoint, IPEndPoint).Port
+        libre.Stop()
+        Directory.CreateDirectory(Utilities.UpdatePath)
+        Dim avisos As Integer = 0
+        Dim reloj As New Timer With {.Interval = 200}
+        AddHandler reloj.Tick, Sub()
+                                   For Each aviso In Application.OpenForms.Cast(Of Form)().Where(Function(v) v.Text = "¡Notificación!").ToList()
+                                       avisos += 1
+                                       aviso.Close()
+                                   Next
+                               End Sub
+        reloj.Start()
+        Try
+            Dim descarga As New frmDownload With {.URL = "http://127.0.0.1:" & puerto & "/descarga/Fallida.exe"}
+            descarga.Show()
+            Dim limite = DateTime.Now.AddSeconds(30)
+            While Not descarga.IsDisposed AndAlso DateTime.Now < limite
+                Application.DoEvents()
+            End While
+        Finally
+            reloj.Stop()
+        End Try
+        Igual(1, avisos, "aviso del error")
+        Verificar(Not File.Exists(Utilities.UpdatePath & "Fallida.exe"), "sin archivo a medias")
+    End Sub
+
     Public Shared Function LeerLogs(prefijo As String) As String
         Return String.Join("", Directory.GetFiles(Utilities.LogsPath, prefijo & "_*.xml").Select(Function(a) File.ReadAllText(a)))
     End Function
