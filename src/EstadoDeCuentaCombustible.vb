@@ -211,7 +211,7 @@ Public Property noAutorizacion As String
             ' Every assignment, including the one XmlSerializer makes on read, runs through CDate2
             ' and Date2Str. The stored text is therefore year-month-day only, and the raw input is
             ' not kept. There is no other way to fill the backing field.
-            _fechaAutorizacion = Utilities.Date2Str(Module1.CDate2(value), "yyyy-MM-dd")
+            _fechaAutorizacion = Utilities.Date2Str(Conversiones.CDate2(value), "yyyy-MM-dd")
         End Set
         Get
             Return _fechaAutorizacion
@@ -282,7 +282,7 @@ Public Class EstadoDeCuentaCombustibleConceptoEstadoDeCuentaCombustible
         Set(value As String)
             ' The incoming text is reparsed and stored in the DateFrmt.ISO8601Sortable_s form,
             ' both when code assigns it and when XML is read. The original string is lost.
-            _Fecha = Utilities.Date2Str(Module1.CDate2(value), Utilities.DateFrmt.ISO8601Sortable_s)
+            _Fecha = Utilities.Date2Str(Conversiones.CDate2(value), Utilities.DateFrmt.ISO8601Sortable_s)
         End Set
         Get
             Return _Fecha

@@ -640,11 +640,11 @@ Public Class detallistaLineItemCustoms
             ' In Visual Basic a Nothing string compares equal to "", so Nothing also takes the
             ' else branch. It is stored as "" and the element is left out.
             If value <> "" Then
-                ' The incoming text is parsed by Module1.CDate2 and rewritten as year-month-day,
+                ' The incoming text is parsed by Conversiones.CDate2 and rewritten as year-month-day,
                 ' so the getter returns the normalized text, not what was assigned. The field
                 ' stays a String, so the serializer writes this text verbatim and applies no date
                 ' format of its own.
-                Me.referenceDateField = Utilities.Date2Str(Module1.CDate2(value), "yyyy-MM-dd")
+                Me.referenceDateField = Utilities.Date2Str(Conversiones.CDate2(value), "yyyy-MM-dd")
                 Me.ReferenceDateSpecified = True
             Else
                 Me.referenceDateField = ""
@@ -786,7 +786,7 @@ Public Class detallistaLineItemLotNumber
             ' Same rule as Customs.ReferenceDate. Non-empty text is parsed and rewritten as
             ' year-month-day, and the productionDate attribute is written.
             If value <> "" Then
-                Me.productionDateField = Utilities.Date2Str(Module1.CDate2(value), "yyyy-MM-dd")
+                Me.productionDateField = Utilities.Date2Str(Conversiones.CDate2(value), "yyyy-MM-dd")
                 Me.productionDateSpecified = True
             Else
                 ' Nothing compares equal to "" here too, so both end up as "" and the attribute is

@@ -326,9 +326,9 @@ Public Class renovacionysustitucionvehiculosDecretoRenovVehicularVehiculosUsados
             Return Me.fechaRegulVehField
         End Get
         Set
-            ' The comparison uses the result of Module1.CDate2, but the field stores the original
-            ' Value.
-            Dim fechaValor As Date = Module1.CDate2(Value)
+            ' The comparison uses the result of Conversiones.CDate2, but the field stores the
+            ' original Value.
+            Dim fechaValor As Date = Conversiones.CDate2(Value)
             ' This equals DateTime.MinValue, the value a Date holds when never assigned or set to
             ' Nothing.
             Dim fechaMinima As Date = New DateTime(0001, 1, 1, 00, 00, 00)

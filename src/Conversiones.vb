@@ -5,10 +5,10 @@ Public Class Warning
    End Sub
 End Class
 
-Friend Module Module1
+Friend Module Conversiones
    Public Const ESTR As String = ""
 
-   Public Function CStr2(obj As Object, Optional returnValue As String = Module1.ESTR) As String
+   Public Function CStr2(obj As Object, Optional returnValue As String = Conversiones.ESTR) As String
       Try
          If obj Is Nothing Then Return returnValue
          ' Guid is checked first because CStr cannot convert it.
