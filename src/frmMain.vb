@@ -7,7 +7,6 @@ Imports System.Xml.Serialization
 Imports Microsoft.Win32
 Imports System.Security.Principal
 
-Imports Chilkat
 Imports System.ComponentModel
 
 Imports ELBEVEL.Log

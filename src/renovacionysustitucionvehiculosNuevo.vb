@@ -1,7 +1,6 @@
 Imports System.Xml.Serialization
 
 Imports System.Collections.Generic
-Imports ELBEVEL.Tipos.CuentaExpress
 
 #Region "VEHICULOS NUEVOS"
 

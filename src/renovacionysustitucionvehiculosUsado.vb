@@ -1,7 +1,5 @@
 Imports System.Xml.Serialization
 
-Imports ELBEVEL.Tipos.CuentaExpress
-
 #Region "VEHICULOS USADOS"
 
 ''' <summary>
