@@ -155,7 +155,7 @@ Public Class ConsumoDeCombustibles11
         Set(value As Decimal)
             Me.subTotalField = value
             ' -1 hides the attribute. Any other value, including 0, marks it for output.
-            If value <> -1 Then
+            If value <> Utilities.DEFAULT_DECIMAL Then
                 Me.subTotalFieldSpecified = True
             Else
                 Me.subTotalFieldSpecified = False
@@ -203,9 +203,9 @@ Public Class ComercioExterior11
         TotalUSDSpecified = False
     End Sub
 
-    Private _Subdivision As Integer = -1
-    Private _TipoCambioUSD As Decimal = -1
-    Private _TotalUSD As Decimal = -1
+    Private _Subdivision As Integer = Utilities.DEFAULT_INTEGER
+    Private _TipoCambioUSD As Decimal = Utilities.DEFAULT_DECIMAL
+    Private _TotalUSD As Decimal = Utilities.DEFAULT_DECIMAL
 
     Public Property Emisor As ComercioExteriorEmisor
     ''' <summary>
@@ -263,7 +263,7 @@ Public Class ComercioExterior11
             _Subdivision = value
             ' Only -1 means "absent". Zero is a real value and is written, so Subdivision = 0
             ' produces the attribute with value 0.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_INTEGER Then
                 SubdivisionSpecified = False
             Else
                 SubdivisionSpecified = True
@@ -281,7 +281,7 @@ Public Class ComercioExterior11
             _TipoCambioUSD = value
             ' Here -1 is both stored and hidden, so the getter returns -1 once the amount has been
             ' cleared.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 TipoCambioUSDSpecified = False
             Else
                 TipoCambioUSDSpecified = True
@@ -297,7 +297,7 @@ Public Class ComercioExterior11
         End Get
         Set(value As Decimal)
             _TotalUSD = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 TotalUSDSpecified = False
             Else
                 TotalUSDSpecified = True
@@ -832,9 +832,9 @@ Public Class ComercioExteriorMercancia
     ''' The field starts at -1 and the flag starts False, so until a value of 0 or more is set the
     ''' getter returns -1 and no attribute is written.
     ''' </summary>
-    Private _CantidadAduana As Decimal = -1
+    Private _CantidadAduana As Decimal = Utilities.DEFAULT_DECIMAL
     Private _UnidadAduana As String
-    Private _ValorUnitarioAduana As Decimal = -1
+    Private _ValorUnitarioAduana As Decimal = Utilities.DEFAULT_DECIMAL
     Private _ValorDolares As Decimal
     <XmlIgnore()>
     Public Property ID As Integer
@@ -887,7 +887,7 @@ Public Class ComercioExteriorMercancia
             ' setting 12.5 stores and writes 12.5; setting -1 afterwards still leaves the getter
             ' returning 12.5, but the attribute is no longer written; setting -3 then changes
             ' nothing.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 CantidadAduanaSpecified = False
             ElseIf value >= 0 Then
                 _CantidadAduana = value
@@ -921,7 +921,7 @@ Public Class ComercioExteriorMercancia
         Set(value As Decimal)
             ' Same rule as CantidadAduana: -1 hides the attribute but keeps the last stored
             ' amount, and other negative values are dropped without changing anything.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 ValorUnitarioAduanaSpecified = False
             ElseIf value >= 0 Then
                 _ValorUnitarioAduana = value

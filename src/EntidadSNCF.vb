@@ -14,8 +14,8 @@ Public Class EntidadSNCF
             Return _MontoRecursoPropio
         End Get
         Set(value As Decimal)
-            If value = -1 Then
-                _MontoRecursoPropio = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _MontoRecursoPropio = Utilities.DEFAULT_DECIMAL
                 MontoRecursoPropioSpecified = False
                 Return
             End If

@@ -27,7 +27,7 @@ Imports System.Runtime.Serialization
             ' The value -1 means "not given". It clears AmountSpecified, and XmlSerializer then
             ' leaves Amount out of the output, so a real amount of -1 can never be written. A new
             ' instance holds 0 with the flag False, so Amount is omitted until it is assigned.
-            If (value = -1) Then
+            If (value = Utilities.DEFAULT_DECIMAL) Then
                 Me.AmountSpecified = False
             Else
                 Me.AmountSpecified = True
@@ -104,7 +104,7 @@ End Class
     ''' The field starts at -1 to match the sentinel checked in the Amount setter. An untouched
     ''' instance reads back -1 and writes no Amount.
     ''' </summary>
-    Private amountField As Decimal = -1
+    Private amountField As Decimal = Utilities.DEFAULT_DECIMAL
 
     Private allowanceOrChargeTypeField As String
 
@@ -141,7 +141,7 @@ End Class
             Me.amountField = value
             ' Any value except -1 marks the amount as present, including 0. Only assigning exactly
             ' -1 suppresses it again.
-            If (value <> -1) Then
+            If (value <> Utilities.DEFAULT_DECIMAL) Then
                 Me.AmountSpecified = True
             Else
                 Me.AmountSpecified = False

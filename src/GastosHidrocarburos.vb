@@ -21,13 +21,13 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
     ''' assigned is left out. Its getter then returns -1, which callers must not treat as a real
     ''' amount.
     ''' </summary>
-    Private _MontoTotalIVA As Decimal = -1
+    Private _MontoTotalIVA As Decimal = Utilities.DEFAULT_DECIMAL
 
-    Private _MontoRetencionISR As Decimal = -1
+    Private _MontoRetencionISR As Decimal = Utilities.DEFAULT_DECIMAL
 
-    Private _MontoRetencionIVA As Decimal = -1
+    Private _MontoRetencionIVA As Decimal = Utilities.DEFAULT_DECIMAL
 
-    Private _MontoRetencionOtrosImpuestos As Decimal = -1
+    Private _MontoRetencionOtrosImpuestos As Decimal = Utilities.DEFAULT_DECIMAL
 
     Private _NumeroPedimentoVinculado As String
 
@@ -35,9 +35,9 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
 
     Private _ClavePagoPedimentoVinculado As String
 
-    Private _MontoIVAPedimento As Decimal = -1
+    Private _MontoIVAPedimento As Decimal = Utilities.DEFAULT_DECIMAL
 
-    Private _OtrosImpuestosPagadosPedimento As Decimal = -1
+    Private _OtrosImpuestosPagadosPedimento As Decimal = Utilities.DEFAULT_DECIMAL
 
     Private _FechaFolioFiscalVinculado As Date
 
@@ -94,7 +94,7 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
             Me._MontoTotalIVA = value
             ' Only exactly -1 hides the attribute. 0 and other negatives, such as -2, are written.
             ' Setting MontoTotalIVASpecified directly afterwards overrides this.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 MontoTotalIVASpecified = False
             Else
                 MontoTotalIVASpecified = True
@@ -116,7 +116,7 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
         End Get
         Set(value As Decimal)
             Me._MontoRetencionISR = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 MontoRetencionISRSpecified = False
             Else
                 MontoRetencionISRSpecified = True
@@ -134,7 +134,7 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
         End Get
         Set(value As Decimal)
             Me._MontoRetencionIVA = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 MontoRetencionIVASpecified = False
             Else
                 MontoRetencionIVASpecified = True
@@ -151,7 +151,7 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
         End Get
         Set(value As Decimal)
             Me._MontoRetencionOtrosImpuestos = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 MontoRetencionOtrosImpuestosSpecified = False
             Else
                 MontoRetencionOtrosImpuestosSpecified = True
@@ -198,7 +198,7 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
         End Get
         Set(value As Decimal)
             Me._MontoIVAPedimento = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 MontoIVAPedimentoSpecified = False
             Else
                 MontoIVAPedimentoSpecified = True
@@ -216,7 +216,7 @@ Public Class GastosHidrocarburosErogacionDocumentoRelacionado
         End Get
         Set(value As Decimal)
             Me._OtrosImpuestosPagadosPedimento = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 OtrosImpuestosPagadosPedimentoSpecified = False
             Else
                 OtrosImpuestosPagadosPedimentoSpecified = True

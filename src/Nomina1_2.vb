@@ -88,37 +88,37 @@ Public Class Nomina1_2
             ' The child totals must be computed first, because the sums below read them.
             PercepcionesNomina1_2.CalcularTotales()
             TotalPercepciones = 0
-            If PercepcionesNomina1_2.TotalSueldos <> -1 Then
+            If PercepcionesNomina1_2.TotalSueldos <> Utilities.DEFAULT_DECIMAL Then
                 TotalPercepciones += PercepcionesNomina1_2.TotalSueldos
             End If
-            If PercepcionesNomina1_2.TotalSeparacionIndemnizacion <> -1 Then
+            If PercepcionesNomina1_2.TotalSeparacionIndemnizacion <> Utilities.DEFAULT_DECIMAL Then
                 TotalPercepciones += PercepcionesNomina1_2.TotalSeparacionIndemnizacion
             End If
-            If PercepcionesNomina1_2.TotalJubilacionPensionRetiro <> -1 Then
+            If PercepcionesNomina1_2.TotalJubilacionPensionRetiro <> Utilities.DEFAULT_DECIMAL Then
                 TotalPercepciones += PercepcionesNomina1_2.TotalJubilacionPensionRetiro
             End If
             ' A sum of zero or less becomes -1. That clears the Specified flag, and the attribute
             ' is left out of the XML.
             If TotalPercepciones <= 0 Then
-                TotalPercepciones = -1
+                TotalPercepciones = Utilities.DEFAULT_DECIMAL
             End If
         Else
-            TotalPercepciones = -1
+            TotalPercepciones = Utilities.DEFAULT_DECIMAL
         End If
         If DeduccionesNomina1_2 IsNot Nothing Then
             DeduccionesNomina1_2.CalcularTotales()
             TotalDeducciones = 0
-            If DeduccionesNomina1_2.TotalImpuestosRetenidos <> -1 Then
+            If DeduccionesNomina1_2.TotalImpuestosRetenidos <> Utilities.DEFAULT_DECIMAL Then
                 TotalDeducciones += DeduccionesNomina1_2.TotalImpuestosRetenidos
             End If
-            If DeduccionesNomina1_2.TotalOtrasDeducciones <> -1 Then
+            If DeduccionesNomina1_2.TotalOtrasDeducciones <> Utilities.DEFAULT_DECIMAL Then
                 TotalDeducciones += DeduccionesNomina1_2.TotalOtrasDeducciones
             End If
             If TotalDeducciones <= 0 Then
-                TotalDeducciones = -1
+                TotalDeducciones = Utilities.DEFAULT_DECIMAL
             End If
         Else
-            TotalDeducciones = -1
+            TotalDeducciones = Utilities.DEFAULT_DECIMAL
         End If
         ' A missing OtrosPagos section, or an empty list, ends as -1, so the attribute is omitted.
         If (OtrosPagos IsNot Nothing) Then
@@ -129,10 +129,10 @@ Public Class Nomina1_2
                 Next
             End If
             If TotalOtrosPagos <= 0 Then
-                TotalOtrosPagos = -1
+                TotalOtrosPagos = Utilities.DEFAULT_DECIMAL
             End If
         Else
-            TotalOtrosPagos = -1
+            TotalOtrosPagos = Utilities.DEFAULT_DECIMAL
         End If
 
     End Sub
@@ -148,8 +148,8 @@ Public Class Nomina1_2
             Return _TotalPercepciones
         End Get
         Set(value As Decimal)
-            If value = -1 Then
-                _TotalPercepciones = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _TotalPercepciones = Utilities.DEFAULT_DECIMAL
                 TotalPercepcionesSpecified = False
                 Return
             End If
@@ -169,8 +169,8 @@ Public Class Nomina1_2
             Return _TotalDeducciones
         End Get
         Set(value As Decimal)
-            If value = -1 Then
-                _TotalDeducciones = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _TotalDeducciones = Utilities.DEFAULT_DECIMAL
                 TotalDeduccionesSpecified = False
                 Return
             End If
@@ -187,8 +187,8 @@ Public Class Nomina1_2
             Return _TotalOtrosPagos
         End Get
         Set(value As Decimal)
-            If value = -1 Then
-                _TotalOtrosPagos = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _TotalOtrosPagos = Utilities.DEFAULT_DECIMAL
                 TotalOtrosPagosSpecified = False
                 Return
             End If

@@ -21,16 +21,16 @@ Public Class PercepcionesNomina1_2
     ''' <summary>
     ''' Starts at -1 with the flag False, so a new object writes no TotalSueldos attribute.
     ''' </summary>
-    Private _TotalSueldos As Decimal = -1
+    Private _TotalSueldos As Decimal = Utilities.DEFAULT_DECIMAL
 
 
     <XmlIgnore()> _
     Public TotalSeparacionIndemnizacionSpecified As Boolean
-    Private _TotalSeparacionIndemnizacion As Decimal = -1
+    Private _TotalSeparacionIndemnizacion As Decimal = Utilities.DEFAULT_DECIMAL
 
     <XmlIgnore()> _
     Public TotalJubilacionPensionRetiroSpecified As Boolean
-    Private _TotalJubilacionPensionRetiro As Decimal = -1
+    Private _TotalJubilacionPensionRetiro As Decimal = Utilities.DEFAULT_DECIMAL
 
     Private _TotalGravado As Decimal
 
@@ -53,8 +53,8 @@ Public Class PercepcionesNomina1_2
             ' Only -1 or a value of 0 or more is stored. Any other negative value is ignored,
             ' and both the value and the flag stay as they were. Setting -5 after 200 leaves
             ' 200 with the flag True. Zero is a real value and turns the flag on.
-            If value = -1 Then
-                _TotalSueldos = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _TotalSueldos = Utilities.DEFAULT_DECIMAL
                 TotalSueldosSpecified = False
             ElseIf value >= 0 Then
                 _TotalSueldos = value
@@ -71,8 +71,8 @@ Public Class PercepcionesNomina1_2
         Set(ByVal value As Decimal)
             ' Same rule as TotalSueldos: -1 clears the flag, 0 or more sets it, and other
             ' negatives are ignored.
-            If value = -1 Then
-                _TotalSeparacionIndemnizacion = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _TotalSeparacionIndemnizacion = Utilities.DEFAULT_DECIMAL
                 TotalSeparacionIndemnizacionSpecified = False
             ElseIf value >= 0 Then
                 _TotalSeparacionIndemnizacion = value
@@ -87,8 +87,8 @@ Public Class PercepcionesNomina1_2
             Return _TotalJubilacionPensionRetiro
         End Get
         Set(ByVal value As Decimal)
-            If value = -1 Then
-                _TotalJubilacionPensionRetiro = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _TotalJubilacionPensionRetiro = Utilities.DEFAULT_DECIMAL
                 TotalJubilacionPensionRetiroSpecified = False
             ElseIf value >= 0 Then
                 _TotalJubilacionPensionRetiro = value
@@ -228,9 +228,9 @@ Public Class PercepcionesNomina1_2
             If Me.TotalGravado < 0 Then Me.TotalGravado = 0
             ' A category that summed to zero or less goes back to -1. This clears its flag, so
             ' the attribute is left out of the XML instead of being written as 0.
-            If Me.TotalSeparacionIndemnizacion <= 0 Then Me.TotalSeparacionIndemnizacion = -1
-            If Me.TotalJubilacionPensionRetiro <= 0 Then Me.TotalJubilacionPensionRetiro = -1
-            If Me.TotalSueldos <= 0 Then Me.TotalSueldos = -1
+            If Me.TotalSeparacionIndemnizacion <= 0 Then Me.TotalSeparacionIndemnizacion = Utilities.DEFAULT_DECIMAL
+            If Me.TotalJubilacionPensionRetiro <= 0 Then Me.TotalJubilacionPensionRetiro = Utilities.DEFAULT_DECIMAL
+            If Me.TotalSueldos <= 0 Then Me.TotalSueldos = Utilities.DEFAULT_DECIMAL
 
         End If
     End Sub
@@ -454,13 +454,12 @@ Public Class HorasExtra1_2
         End Set
     End Property
     ''' <summary>
-    ''' Returning Nothing for -1 makes XmlSerializer leave the attribute out. CDec only widens
-    ''' the integer before comparing, so this is the same as testing HorasExtra = -1.
+    ''' Returning Nothing for -1 makes XmlSerializer leave the attribute out.
     ''' </summary>
     <DataMemberAttribute(), XmlAttribute("HorasExtra")> _
     Public Property HorasExtraTexto() As String
         Get
-            If CDec(HorasExtra) = -1 Then Return Nothing
+            If HorasExtra = Utilities.DEFAULT_INTEGER Then Return Nothing
             Return String.Format("{0}", HorasExtra)
         End Get
         Set(ByVal Value As String)
@@ -490,7 +489,7 @@ Public Class HorasExtra1_2
         Get
             ' String.Format and Decimal.TryParse both use the invariant culture, so the decimal
             ' separator is always a point, whatever the machine's regional settings.
-            If Me.ImportePagado = -1 Then Return Nothing
+            If Me.ImportePagado = Utilities.DEFAULT_DECIMAL Then Return Nothing
             Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.ImportePagado)
         End Get
         Set(ByVal Value As String)
@@ -534,7 +533,7 @@ Public Class JubilacionPensionRetiro
     <DataMemberAttribute(), XmlAttributeAttribute("IngresoAcumulable")> _
     Public Property IngresoAcumulableTexto() As String
         Get
-            If Me.IngresoAcumulable = -1 Then Return Nothing
+            If Me.IngresoAcumulable = Utilities.DEFAULT_DECIMAL Then Return Nothing
             Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoAcumulable)
         End Get
         Set(ByVal Value As String)
@@ -571,7 +570,7 @@ Public Class JubilacionPensionRetiro
     <DataMemberAttribute(), XmlAttribute("IngresoNoAcumulable")> _
     Public Property IngresoNoAcumulableTexto() As String
         Get
-            If Me.IngresoNoAcumulable = -1 Then Return Nothing
+            If Me.IngresoNoAcumulable = Utilities.DEFAULT_DECIMAL Then Return Nothing
             Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoNoAcumulable)
         End Get
         Set(ByVal Value As String)
@@ -592,9 +591,9 @@ Public Class JubilacionPensionRetiro
     Public Sub New()
 
         Me.TotalUnaExhibicionSpecified = False
-        Me._TotalUnaExhibicion = -1
-        Me._TotalParcialidad = -1
-        Me._MontoDiario = -1
+        Me._TotalUnaExhibicion = Utilities.DEFAULT_DECIMAL
+        Me._TotalParcialidad = Utilities.DEFAULT_DECIMAL
+        Me._MontoDiario = Utilities.DEFAULT_DECIMAL
 
     End Sub
 
@@ -607,8 +606,8 @@ Public Class JubilacionPensionRetiro
 
             ' Same rule as the earnings totals: -1 clears the flag, 0 or more sets it, and
             ' other negatives are ignored.
-            If value = -1 Then
-                Me._TotalUnaExhibicion = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                Me._TotalUnaExhibicion = Utilities.DEFAULT_DECIMAL
                 TotalUnaExhibicionSpecified = False
             ElseIf value >= 0 Then
                 Me._TotalUnaExhibicion = value
@@ -623,8 +622,8 @@ Public Class JubilacionPensionRetiro
             Return Me._TotalParcialidad
         End Get
         Set(ByVal value As Decimal)
-            If value = -1 Then
-                Me._TotalParcialidad = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                Me._TotalParcialidad = Utilities.DEFAULT_DECIMAL
                 TotalParcialidadSpecified = False
             ElseIf value >= 0 Then
                 Me._TotalParcialidad = value
@@ -639,8 +638,8 @@ Public Class JubilacionPensionRetiro
             Return Me._MontoDiario
         End Get
         Set(ByVal value As Decimal)
-            If value = -1 Then
-                Me._MontoDiario = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                Me._MontoDiario = Utilities.DEFAULT_DECIMAL
                 MontoDiarioSpecified = False
             ElseIf value >= 0 Then
                 Me._MontoDiario = value
@@ -674,7 +673,7 @@ Public Class SeparacionIndemnizacion
     <DataMemberAttribute(), XmlAttribute("UltimoSueldoMensOrd")> _
     Public Property UltimSueldoMensOrdTexto() As String
         Get
-            If Me.UltimoSueldoMensOrd = -1 Then Return Nothing
+            If Me.UltimoSueldoMensOrd = Utilities.DEFAULT_DECIMAL Then Return Nothing
             Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.UltimoSueldoMensOrd)
         End Get
         Set(ByVal Value As String)
@@ -716,7 +715,7 @@ Public Class SeparacionIndemnizacion
     <DataMemberAttribute(), XmlAttribute("IngresoAcumulable")> _
     Public Property IngresoAcumulableTexto() As String
         Get
-            If Me.IngresoAcumulable = -1 Then Return Nothing
+            If Me.IngresoAcumulable = Utilities.DEFAULT_DECIMAL Then Return Nothing
             Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoAcumulable)
         End Get
         Set(ByVal Value As String)
@@ -744,7 +743,7 @@ Public Class SeparacionIndemnizacion
     <DataMemberAttribute(), XmlAttribute("IngresoNoAcumulable")> _
     Public Property IngresoNoAcumulableTexto() As String
         Get
-            If Me.IngresoNoAcumulable = -1 Then Return Nothing
+            If Me.IngresoNoAcumulable = Utilities.DEFAULT_DECIMAL Then Return Nothing
             Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", Me.IngresoNoAcumulable)
         End Get
         Set(ByVal Value As String)
@@ -782,7 +781,7 @@ Public Class SeparacionIndemnizacion
         Get
             ' Returns Nothing for -1, so the NumAñosServicio attribute is omitted. Text that
             ' is not a whole number stores 0.
-            If CDec(Me.NumAñosServicio) = -1 Then Return Nothing
+            If Me.NumAñosServicio = Utilities.DEFAULT_INTEGER Then Return Nothing
             Return String.Format("{0}", Me.NumAñosServicio)
         End Get
         Set(ByVal Value As String)
@@ -807,12 +806,12 @@ Public Class DeduccionesNomina1_2
     <XmlIgnore()> _
     Public TotalOtrasDeduccionesSpecified As Boolean = False
 
-    Private _TotalOtrasDeducciones As Decimal = -1
+    Private _TotalOtrasDeducciones As Decimal = Utilities.DEFAULT_DECIMAL
 
     <XmlIgnore()> _
     Public TotalImpuestosRetenidosSpecified As Boolean = False
 
-    Private _TotalImpuestosRetenidos As Decimal = -1
+    Private _TotalImpuestosRetenidos As Decimal = Utilities.DEFAULT_DECIMAL
 
     Private _ListaDeducciones As List(Of DeduccionNomina1_2)
 
@@ -822,8 +821,8 @@ Public Class DeduccionesNomina1_2
             Return Me._TotalOtrasDeducciones
         End Get
         Set(ByVal value As Decimal)
-            If value = -1 Then
-                Me._TotalOtrasDeducciones = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                Me._TotalOtrasDeducciones = Utilities.DEFAULT_DECIMAL
                 TotalOtrasDeduccionesSpecified = False
             ElseIf value >= 0 Then
                 Me._TotalOtrasDeducciones = value
@@ -840,8 +839,8 @@ Public Class DeduccionesNomina1_2
         End Get
         Set(ByVal value As Decimal)
 
-            If value = -1 Then
-                Me._TotalImpuestosRetenidos = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                Me._TotalImpuestosRetenidos = Utilities.DEFAULT_DECIMAL
                 TotalImpuestosRetenidosSpecified = False
             ElseIf value >= 0 Then
                 Me._TotalImpuestosRetenidos = value
@@ -883,8 +882,8 @@ Public Class DeduccionesNomina1_2
             Next
             ' A total that ended at zero or less becomes -1, which clears its flag so the
             ' attribute is left out.
-            If Me.TotalImpuestosRetenidos <= 0 Then Me.TotalImpuestosRetenidos = -1
-            If Me.TotalOtrasDeducciones <= 0 Then Me.TotalOtrasDeducciones = -1
+            If Me.TotalImpuestosRetenidos <= 0 Then Me.TotalImpuestosRetenidos = Utilities.DEFAULT_DECIMAL
+            If Me.TotalOtrasDeducciones <= 0 Then Me.TotalOtrasDeducciones = Utilities.DEFAULT_DECIMAL
 
 
         End If
@@ -1157,7 +1156,7 @@ Public Class IncapacidadNomina1_2
     <XmlIgnore()> _
     Public ImporteMonetarioSpecified As Boolean
 
-    Private _ImporteMonetario As Decimal = -1
+    Private _ImporteMonetario As Decimal = Utilities.DEFAULT_DECIMAL
 
 
     <XmlIgnore()> _
@@ -1189,7 +1188,7 @@ Public Class IncapacidadNomina1_2
     <DataMemberAttribute(), XmlAttribute("DiasIncapacidad")> _
     Public Property DiasIncapacidadTexto() As String
         Get
-            If CDec(Me.DiasIncapacidad) = -1 Then Return Nothing
+            If Me.DiasIncapacidad = Utilities.DEFAULT_INTEGER Then Return Nothing
             Return String.Format("{0}", Me.DiasIncapacidad)
         End Get
         Set(ByVal Value As String)
@@ -1219,8 +1218,8 @@ Public Class IncapacidadNomina1_2
         Set(ByVal value As Decimal)
             ' Same rule as the other optional amounts: -1 clears the flag, 0 or more sets it,
             ' and other negatives are ignored.
-            If value = -1 Then
-                Me._ImporteMonetario = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                Me._ImporteMonetario = Utilities.DEFAULT_DECIMAL
                 ImporteMonetarioSpecified = False
             ElseIf value >= 0 Then
                 Me._ImporteMonetario = value

@@ -263,8 +263,8 @@ Public Class ObrasArteAntiguedades
     <System.Xml.Serialization.XmlAttribute("OtrosTituloAdquirido"), Runtime.Serialization.DataMemberAttribute()> _
     Public Property OtrosTituloAdquirido As String
 
-    Private _IVA As Decimal = -1
-    Private _Subtotal As Decimal = -1
+    Private _IVA As Decimal = Utilities.DEFAULT_DECIMAL
+    Private _Subtotal As Decimal = Utilities.DEFAULT_DECIMAL
 
     ''' <summary>
     ''' -1 is the "not given" marker. Setting it turns SubtotalSpecified off so the attribute is
@@ -277,7 +277,7 @@ Public Class ObrasArteAntiguedades
         End Get
         Set(ByVal value As Decimal)
             _Subtotal = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 SubtotalSpecified = False
             Else
                 SubtotalSpecified = True
@@ -302,7 +302,7 @@ Public Class ObrasArteAntiguedades
         End Get
         Set(ByVal value As Decimal)
             _IVA = value
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 IVASpecified = False
             Else
                 IVASpecified = True
@@ -395,7 +395,7 @@ Public Class PagosPago
     <System.Xml.Serialization.XmlAttribute()> _
     Public Property MonedaP As String
 
-    Private _TipoCambioP As Decimal = -1
+    Private _TipoCambioP As Decimal = Utilities.DEFAULT_DECIMAL
 
     ''' <summary>
     ''' The setter treats -1 as "clear" and ignores every other negative. For example, setting 18.5
@@ -408,7 +408,7 @@ Public Class PagosPago
             Return _TipoCambioP
         End Get
         Set(ByVal value As Decimal)
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 Me.TipoCambioPSpecified = False
             Else
                 If value < 0 Then

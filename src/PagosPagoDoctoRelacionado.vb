@@ -11,12 +11,12 @@
     ''' <summary>
     ''' -1 marks unset. The flags start False, so a new instance writes none of these amounts.
     ''' </summary>
-    Private _TipoCambioDR As Decimal = -1
+    Private _TipoCambioDR As Decimal = Utilities.DEFAULT_DECIMAL
     Private _MetodoDePagoDR As String
     Private _NumParcialidad As String
-    Private _ImpSaldoAnt As Decimal = -1
-    Private _ImpPagado As Decimal = -1
-    Private _ImpSaldoInsoluto As Decimal = -1
+    Private _ImpSaldoAnt As Decimal = Utilities.DEFAULT_DECIMAL
+    Private _ImpPagado As Decimal = Utilities.DEFAULT_DECIMAL
+    Private _ImpSaldoInsoluto As Decimal = Utilities.DEFAULT_DECIMAL
 
     ''' <summary>
     ''' Excluded from the XML.
@@ -71,7 +71,7 @@
             ' leaves the stored value as it was. Other negatives change nothing. Zero and above
             ' are stored and flagged. Example: set 2.5, then -1, and the getter still returns 2.5,
             ' but the attribute is omitted.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 TipoCambioDRSpecified = False
             Else
                 If value >= 0 Then
@@ -117,7 +117,7 @@
     <Xml.Serialization.XmlAttribute()>
     Public Property ImpSaldoAnt As Decimal
         Set(value As Decimal)
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 ImpSaldoAntSpecified = False
             Else
                 If value >= 0 Then
@@ -136,7 +136,7 @@
     <Xml.Serialization.XmlAttribute()>
     Public Property ImpPagado As Decimal
         Set(value As Decimal)
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 ImpPagadoSpecified = False
             Else
                 If value >= 0 Then
@@ -155,7 +155,7 @@
     <Xml.Serialization.XmlAttribute()>
     Public Property ImpSaldoInsoluto As Decimal
         Set(value As Decimal)
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 ImpSaldoInsolutoSpecified = False
             Else
                 If value >= 0 Then

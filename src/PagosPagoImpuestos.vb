@@ -4,8 +4,8 @@
 <Serializable()> Public Class PagosPagoImpuestos
     Private _Retenciones As List(Of PagosPagoImpuestosRetencion)
     Private _Traslados As List(Of PagosPagoImpuestosTraslado)
-    Private _TotalImpuestosRetenidos As Decimal = -1
-    Private _TotalImpuestosTrasladados As Decimal = -1
+    Private _TotalImpuestosRetenidos As Decimal = Utilities.DEFAULT_DECIMAL
+    Private _TotalImpuestosTrasladados As Decimal = Utilities.DEFAULT_DECIMAL
 
     ''' <summary>
     ''' Written as a Retenciones wrapper holding one Retencion element per item. A null list writes
@@ -39,7 +39,7 @@
         Set(value As Decimal)
             ' -1 only clears the flag. Other negatives are ignored. Zero and above are stored and
             ' written.
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 TotalImpuestosRetenidosSpecified = False
             Else
                 If value >= 0 Then
@@ -58,7 +58,7 @@
     <Xml.Serialization.XmlAttribute()>
     Public Property TotalImpuestosTrasladados As Decimal
         Set(value As Decimal)
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 TotalImpuestosTrasladadosSpecified = False
             Else
                 If value >= 0 Then

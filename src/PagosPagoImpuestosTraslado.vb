@@ -49,7 +49,7 @@ Imports System.Xml.Serialization
     <XmlAttribute()>
     Public Property Importe As Decimal
         Set(value As Decimal)
-            If value = -1 Then
+            If value = Utilities.DEFAULT_DECIMAL Then
                 ImporteSpecified = False
             Else
                 If value >= 0 Then

@@ -61,8 +61,8 @@ Public Class ReceptorNomina1_2
             Return _SalarioBaseCotApor
         End Get
         Set(value As Decimal)
-            If value = -1 Then
-                _SalarioBaseCotApor = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _SalarioBaseCotApor = Utilities.DEFAULT_DECIMAL
                 SalarioBaseCotAporSpecified = False
                 Return
             End If
@@ -79,8 +79,8 @@ Public Class ReceptorNomina1_2
             Return _SalarioDiarioIntegrado
         End Get
         Set(value As Decimal)
-            If value = -1 Then
-                _SalarioDiarioIntegrado = -1
+            If value = Utilities.DEFAULT_DECIMAL Then
+                _SalarioDiarioIntegrado = Utilities.DEFAULT_DECIMAL
                 SalarioDiarioIntegradoSpecified = False
                 Return
             End If

@@ -188,7 +188,7 @@ End Class
             ' -1 means "not given": it clears the flag and keeps the stored value. Other
             ' negatives are ignored, so the previous value stays. Zero and positive values are
             ' stored.
-            If (value = -1) Then
+            If (value = Utilities.DEFAULT_DECIMAL) Then
                 Me.valorUnitarioSpecified = False
             ElseIf (value >= 0) Then
                 Me.valorUnitarioField = value
@@ -219,7 +219,7 @@ End Class
         Set(ByVal value As Decimal)
             ' Same rule as valorUnitario: -1 clears the flag, other negatives are ignored, and 0
             ' or more is stored.
-            If (value = -1) Then
+            If (value = Utilities.DEFAULT_DECIMAL) Then
                 Me.importeSpecified = False
             ElseIf (value >= 0) Then
                 Me.importeField = value
@@ -249,8 +249,8 @@ End Class
         MyBase.New()
         Me.valorUnitarioSpecified = False
         Me.importeSpecified = False
-        Me.valorUnitarioField = -1
-        Me.importeField = -1
+        Me.valorUnitarioField = Utilities.DEFAULT_DECIMAL
+        Me.importeField = Utilities.DEFAULT_DECIMAL
     End Sub
 
 End Class

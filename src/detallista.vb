@@ -106,7 +106,7 @@ Public Class detallistaAllowanceChargeMonetaryAmountOrPercentageRate
     ''' -1 marks the percentage as not given. The field starts at -1 and percentageSpecified starts
     ''' False, so a rate whose percentage is never assigned writes no percentage element.
     ''' </summary>
-    Private percentageField As Decimal = -1
+    Private percentageField As Decimal = Utilities.DEFAULT_DECIMAL
 
     Private baseField As String
 
@@ -118,7 +118,7 @@ Public Class detallistaAllowanceChargeMonetaryAmountOrPercentageRate
             ' Any value other than -1 turns percentageSpecified on, zero included, so assigning 0
             ' writes a 0 percentage. Assigning -1 turns it off again, which means a percentage of
             ' exactly -1 can never be written.
-            If value <> -1 Then
+            If value <> Utilities.DEFAULT_DECIMAL Then
                 Me.percentageSpecified = True
             Else
                 Me.percentageSpecified = False

@@ -716,7 +716,7 @@ Public Class detallistaCurrency
     ''' -1 marks "no rate". A fresh instance therefore writes no rateOfChange element, and a rate of
     ''' exactly -1 cannot be written through the setter.
     ''' </summary>
-    private rateOfChangeField as Decimal = -1
+    private rateOfChangeField as Decimal = Utilities.DEFAULT_DECIMAL
 
     Private rateOfChangeFieldSpecified As Boolean
 
@@ -754,7 +754,7 @@ Public Class detallistaCurrency
         Set(ByVal value As Decimal)
             ' Every assignment recomputes the flag. For example, assigning 17.5 sets it True, and
             ' assigning -1 later clears it, which removes a rate set earlier.
-            If value <> -1 Then
+            If value <> Utilities.DEFAULT_DECIMAL Then
                 Me.rateOfChangeSpecified = True
             Else
                 Me.rateOfChangeSpecified = False

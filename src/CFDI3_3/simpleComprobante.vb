@@ -112,8 +112,8 @@ Namespace CFDI3_3
     ''' </summary>
     <SerializableAttribute()>
     Public Class Impuestos
-        Private _TotalImpuestosRetenidos As Decimal = -1
-        Private _TotalImpuestosTrasladados As Decimal = -1
+        Private _TotalImpuestosRetenidos As Decimal = Utilities.DEFAULT_DECIMAL
+        Private _TotalImpuestosTrasladados As Decimal = Utilities.DEFAULT_DECIMAL
         Private _Retenciones As List(Of Retencion)
         Private _Traslados As List(Of Traslado)
 
@@ -126,7 +126,7 @@ Namespace CFDI3_3
                 _TotalImpuestosRetenidos = value
                 ' A value below -1, such as -2, changes neither flag, so the flag keeps whatever
                 ' the previous assignment left.
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     TotalImpuestosRetenidosSpecified = False
                 ElseIf value >= 0 Then
                     TotalImpuestosRetenidosSpecified = True
@@ -148,7 +148,7 @@ Namespace CFDI3_3
             End Get
             Set(ByVal value As Decimal)
                 _TotalImpuestosTrasladados = value
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     TotalImpuestosTrasladadosSpecified = False
                 ElseIf value >= 0 Then
                     TotalImpuestosTrasladadosSpecified = True
@@ -283,7 +283,7 @@ Namespace CFDI3_3
         Private _Descripcion As String
         Private _ValorUnitario As Decimal
         Private _Importe As Decimal
-        Private _Descuento As Decimal = -1
+        Private _Descuento As Decimal = Utilities.DEFAULT_DECIMAL
         Private _ConceptoImpuestos As ImpuestosConcepto
         Private _CuentaPredial As CuentaPredial
         Private _ComplementoConcepto As ComplementoConcepto
@@ -387,7 +387,7 @@ Namespace CFDI3_3
             End Get
             Set(ByVal value As Decimal)
                 Me._Descuento = value
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     DescuentoSpecified = False
                 Else
                     DescuentoSpecified = True
@@ -485,9 +485,9 @@ Namespace CFDI3_3
         Private _Cantidad As Decimal
         Private _Unidad As String
         Private _Descripcion As String
-        Private _Importe As Decimal = -1
+        Private _Importe As Decimal = Utilities.DEFAULT_DECIMAL
         Private _InformacionAduanera As List(Of InformacionAduanera)
-        Private _ValorUnitario As Decimal = -1
+        Private _ValorUnitario As Decimal = Utilities.DEFAULT_DECIMAL
         <XmlIgnore> Public Property ID As String
         <XmlAttribute()> Public Property ClaveProdServ() As String
             Get
@@ -548,7 +548,7 @@ Namespace CFDI3_3
                 Me._ValorUnitario = value
                 ' Only exactly -1 means unset. Any other value, negative ones included, turns the
                 ' attribute on.
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     ValorUnitarioSpecified = False
                 Else
                     ValorUnitarioSpecified = True
@@ -565,7 +565,7 @@ Namespace CFDI3_3
             End Get
             Set(ByVal value As Decimal)
                 Me._Importe = value
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     ImporteSpecified = False
                 Else
                     ImporteSpecified = True
@@ -682,8 +682,8 @@ Namespace CFDI3_3
         Private _Base As Decimal
         Private _Impuesto As String
         Private _TipoFactor As String
-        Private _TasaOCuota As Decimal = -1
-        Private _Importe As Decimal = -1
+        Private _TasaOCuota As Decimal = Utilities.DEFAULT_DECIMAL
+        Private _Importe As Decimal = Utilities.DEFAULT_DECIMAL
 
         <XmlIgnore> Public Property ID As String
         <XmlAttribute()>
@@ -727,7 +727,7 @@ Namespace CFDI3_3
             Set(ByVal value As Decimal)
                 Me._TasaOCuota = value
                 ' Only -1 means "not set"; 0 is written as "0".
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     TasaOCuotaSpecified = False
                 Else
                     TasaOCuotaSpecified = True
@@ -742,7 +742,7 @@ Namespace CFDI3_3
             End Get
             Set(ByVal value As Decimal)
                 Me._Importe = value
-                If value = -1 Then
+                If value = Utilities.DEFAULT_DECIMAL Then
                     ImporteSpecified = False
                 Else
                     ImporteSpecified = True
