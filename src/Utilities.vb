@@ -1112,7 +1112,7 @@ Public Class Utilities
                 .AppendFormat(" stackTrace=""{0}""", HttpUtility.HtmlEncode(excepcion.StackTrace))
                 .AppendFormat(" source=""{0}""", HttpUtility.HtmlEncode(excepcion.Source))
 
-                .AppendFormat(" mensajeAdicional=""{0}"" />{1}{2}", HttpUtility.HtmlEncode(excepcion.Message), Microsoft.VisualBasic.ChrW(13), Microsoft.VisualBasic.ChrW(10))
+                .AppendFormat(" mensajeAdicional=""{0}"" />{1}{2}", HttpUtility.HtmlEncode(excepcion.Message), vbCr, vbLf)
             End With
 
             ' AppPath already ends with a backslash, so this path has a doubled separator before

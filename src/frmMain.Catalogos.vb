@@ -56,29 +56,25 @@ Partial Public Class frmMain
             File.Delete(rutazip)
 
             'Comprimir archivos XML.
-            Dim filelocation As String
-            Dim sZipFileName = rutazip
-            Dim fs As FileStream = File.Create(sZipFileName)
+            Dim fs As FileStream = File.Create(rutazip)
             Dim oStream As New ICSharpCode.SharpZipLib.Zip.ZipOutputStream(fs)
             Dim buffer As Byte()
-            Dim ooEntry As ICSharpCode.SharpZipLib.Zip.ZipEntry
+            Dim entrada As ICSharpCode.SharpZipLib.Zip.ZipEntry
 
             'Agregar los archivos XML que se tengan error.
             For Each rutaComprobanteError As String In oReporteXML.lRutaComprobanteError
-                filelocation = rutaComprobanteError
-
-                Origen = File.OpenRead(filelocation)
+                Origen = File.OpenRead(rutaComprobanteError)
                 buffer = New Byte(CInt(Origen.Length - 1)) {}
                 Origen.Read(buffer, 0, buffer.Length)
                 Origen.Dispose()
 
                 'Crear el objeto de la entrada del Zip.
-                ooEntry = New ICSharpCode.SharpZipLib.Zip.ZipEntry(filelocation.Split("\"c).Last)
-                ooEntry.DateTime = DateTime.Now
-                ooEntry.Size = buffer.Length
+                entrada = New ICSharpCode.SharpZipLib.Zip.ZipEntry(rutaComprobanteError.Split("\"c).Last)
+                entrada.DateTime = DateTime.Now
+                entrada.Size = buffer.Length
 
                 'Agregar el archivo al Zip.
-                oStream.PutNextEntry(ooEntry)
+                oStream.PutNextEntry(entrada)
                 oStream.Write(buffer, 0, buffer.Length)
             Next
             ' Finish writes the zip's central directory and Close also closes fs. The file must be
@@ -86,7 +82,7 @@ Partial Public Class frmMain
             oStream.Finish()
             oStream.Close()
 
-            Origen = File.OpenRead(sZipFileName)
+            Origen = File.OpenRead(rutazip)
             Dim archivoBytesZip(CInt(Origen.Length - 1)) As Byte
             Origen.Read(archivoBytesZip, 0, archivoBytesZip.Length)
             Origen.Dispose()
