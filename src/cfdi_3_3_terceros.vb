@@ -529,8 +529,7 @@ Public Class TimbreFiscalDigital11
     ''' Written as xsi:schemaLocation. The value is a namespace followed by its schema location,
     ''' separated by a space.
     ''' </summary>
-    Dim _schemaLocation As String = "http://www.sat.gob.mx/TimbreFiscalDigital " & _
-         "http://www.sat.gob.mx/sitio_internet/cfd/TimbreFiscalDigital/TimbreFiscalDigitalv11.xsd"
+    Dim _schemaLocation As String = Utilities.SCHEMALOCATION_TIMBREFISCALDIGITAL_11
     <XmlAttribute(AttributeName:="schemaLocation", [Namespace]:="http://www.w3.org/2001/XMLSchema-instance")> Public Property schemaLocation() As String
         Get
             Return _schemaLocation
@@ -632,8 +631,8 @@ Public Class TimbreFiscalDigital11
             ' prefixes.
             Dim ns As New XmlSerializerNamespaces()
             With ns
-                .Add("tfd", "http://www.sat.gob.mx/TimbreFiscalDigital")
-                .Add("xsi", "http://www.w3.org/2001/XMLSchema-instance")
+                .Add("tfd", Utilities.NAMESPACE_TIMBREFISCALDIGITAL_11)
+                .Add("xsi", Utilities.NAMESPACE_SCHEMA_INSTANCE)
             End With
 
             Dim settings As New System.Xml.XmlWriterSettings()
@@ -678,7 +677,7 @@ Public Class TimbreFiscalDigital11
             Dim xslt As New System.Xml.Xsl.XslCompiledTransform()
             ' The file name is appended with no separator, so XsltPath must already end in a path
             ' separator.
-            Dim xslt_path As String = (Utilities.XsltPath & "TimbreFiscalDigitalv11.xslt")
+            Dim xslt_path As String = Utilities.XsltPath & Utilities.XSLT_TFD11
             If (Not IO.File.Exists(xslt_path)) Then
                 ' This message does not reach the caller, because the Catch below turns it into
                 ' "".
